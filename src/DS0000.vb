@@ -1,0 +1,2 @@
+Partial Class DS0000 
+End Class
