@@ -205,7 +205,7 @@ Partial Public Class Frm0000MAIN
 
     End Sub
 
-    Private Sub Dgvフォルダ編集_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub Dgvフォルダ編集_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Dgvフォルダ編集.CellValueChanged
 
         If Pflg処理 Then Exit Sub
 
@@ -298,7 +298,7 @@ Partial Public Class Frm0000MAIN
 
     End Sub
 
-    Private Sub Dgvフォルダ編集_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub Dgvフォルダ編集_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Dgvフォルダ編集.CellDoubleClick
 
         Dim dgv As DataGridView = CType(sender, DataGridView)
 
@@ -333,14 +333,14 @@ Partial Public Class Frm0000MAIN
 
     End Sub
 
-    Private Sub Dgvフォルダ編集_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub Dgvフォルダ編集_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles Dgvフォルダ編集.DataError
         Dim dgv As DataGridView = CType(sender, DataGridView)
         ZCMESSAGE.M_Msg("Eその他", "入力形式が正しくありません。")
         ' Reverts the cell to its previous value after invalid input.
         dgv.CancelEdit()
     End Sub
 
-    Private Sub Dgvフォルダ編集_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Dgvフォルダ編集_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Dgvフォルダ編集.KeyDown
 
         Dim dgv As DataGridView = CType(sender, DataGridView)
 
@@ -356,7 +356,7 @@ Partial Public Class Frm0000MAIN
 
     End Sub
 
-    Private Sub Dgvフォルダ編集_Sorted(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Dgvフォルダ編集_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dgvフォルダ編集.Sorted
 
         ' No re-check while a programmatic change is in progress.
         If Pflg処理 Then Exit Sub
@@ -365,13 +365,13 @@ Partial Public Class Frm0000MAIN
 
     End Sub
 
-    Private Sub Dgvフォルダ編集_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Dgvフォルダ編集_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dgvフォルダ編集.Enter
         ' Strong selection colours are used only while the grid has focus.
         Dgvフォルダ編集.DefaultCellStyle.SelectionBackColor = SystemColors.Highlight
         Dgvフォルダ編集.DefaultCellStyle.SelectionForeColor = SystemColors.HighlightText
     End Sub
 
-    Private Sub Dgvフォルダ編集_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Dgvフォルダ編集_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dgvフォルダ編集.Leave
         Dgvフォルダ編集.DefaultCellStyle.SelectionBackColor = SystemColors.Control
         Dgvフォルダ編集.DefaultCellStyle.SelectionForeColor = SystemColors.ControlText
     End Sub

@@ -93,7 +93,7 @@ Partial Public Class Frm0000MAIN
         ' The comma list is read by position: element k feeds case k + 3. The order of these cases
         ' must match the order written in FormClosing. An empty element stops reading, and
         ' elements past the 35th are ignored.
-        For Each data In DisplayStr.Split(","c)
+        For Each data As String In DisplayStr.Split(","c)
             If data.Equals(String.Empty) = True Then Exit For
 
             Select Case intMaxCol

@@ -1,9 +1,9 @@
 Imports System.Data.OleDb
 
 Module ZCCOMMON
-    Public PobjSQLConnect As New OleDbConnection
+    Public PobjSQLConnect As OleDbConnection                'Mono は OleDb 未実装のため接続時に作成する
     Public PobjSQLTrans As OleDbTransaction
-    Public PobjSQLConnectMst As New OleDbConnection
+    Public PobjSQLConnectMst As OleDbConnection
     Public StrSettings() As UdtSetting = Nothing            'XML設定情報用
     Public StrPTs() As UdtPT                                '置換文字情報用
     Public PstrFile() As String                             'ファイル一覧保存用
@@ -11,7 +11,7 @@ Module ZCCOMMON
     ''--【データベース接続】-----------------------------------------------------------------------
     Public Function C_DB_Connection(ByVal strDBConnect As String) As Short
         On Error GoTo L0
-        ''
+        If PobjSQLConnect Is Nothing Then PobjSQLConnect = New OleDbConnection
         If PobjSQLConnect.State = ConnectionState.Closed Then
             ' The connection string is only assigned while closed, since an open OleDbConnection
             ' does not allow it to change. While the connection is open the argument is ignored.
@@ -28,7 +28,7 @@ L0:
     End Function
     Public Function C_DB_Connection2(ByVal strDBConnect As String) As Short
         On Error GoTo L0
-        ''
+        If PobjSQLConnectMst Is Nothing Then PobjSQLConnectMst = New OleDbConnection
         If PobjSQLConnectMst.State = ConnectionState.Closed Then
             PobjSQLConnectMst.ConnectionString = strDBConnect
             PobjSQLConnectMst.Open()
