@@ -334,7 +334,7 @@ Partial Public Class Frm0000MAIN
 
 
     ''' <summary>
-    ''' No value is returned, so callers always get False.
+    ''' Returns True once the save has run, so the caller goes on.
     ''' </summary>
     Private Function F_ファイル編集_SAVE() As Boolean
         S_ラベル_Disp("プロパティ更新中")
@@ -353,10 +353,11 @@ Partial Public Class Frm0000MAIN
 
 
         Dgvファイル編集.ResumeLayout() : S_ラベル_Disp("")
+        Return True
     End Function
 
     ''' <summary>
-    ''' No value is returned, so callers always get False.
+    ''' Returns True once the save has run, so the caller goes on.
     ''' </summary>
     Private Function F_フォルダ編集_SAVE() As Boolean
         S_ラベル_Disp("フォルダ更新中")
@@ -391,6 +392,7 @@ Partial Public Class Frm0000MAIN
         End If
 
         Dgvフォルダ編集.ResumeLayout() : S_ラベル_Disp("")
+        Return True
     End Function
 
 End Class

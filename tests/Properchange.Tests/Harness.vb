@@ -39,7 +39,7 @@ Module Harness
         PTstrAPPF = strApp & "\"
         StrSettings = Nothing
         DSP = New DS0000 : DSS = New DS0000 : DSE = New DS0000 : DSG = New DS0000 : DSF = New DS0000 : DSFE = New DS0000
-        Messages.Clear()
+        Messages.Clear() : Answers.Clear() : OnDialog = Nothing : FileToPick = Nothing
         Tmr = New System.Windows.Forms.Timer With {.Interval = 50}
         Tmr.Start()
         Dim frm As Frm0000MAIN = Global.Properchange.My.MyProject.Forms.Frm0000MAIN
@@ -62,6 +62,29 @@ Module Harness
         Tmr.Stop()
     End Sub
 
+    'プロパティ編集(またはフォルダ編集)タブでフォルダを開く
+    Public Function OpenFolder(ByVal strApp As String, ByVal strData As String, Optional ByVal booFolders As Boolean = False) As Frm0000MAIN
+        WriteSettings(strApp, "自動更新チェック", "False")
+        Dim frm = Start(strApp)
+        frm.Fbdフォルダ.SelectedPath = strData
+        Answers.Enqueue(DialogResult.No)       'サブフォルダは読み込まない
+        frm.TabMAIN.SelectedIndex = If(booFolders, 1, 0)
+        If booFolders Then frm.Btnフォルダを開くF.PerformClick() Else frm.Btnフォルダを開く.PerformClick()
+        Pump(300)
+        Return frm
+    End Function
+
+    Public Function RowOf(ByVal dgv As DataGridView, ByVal strName As String) As DataGridViewRow
+        Return dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(1).Value) = strName)
+    End Function
+
+    'セルを選んで値を入れる(利用者の編集と同じく CurrentCell を通す)
+    Public Sub Edit(ByVal dgv As DataGridView, ByVal row As DataGridViewRow, ByVal intCol As Integer, ByVal objValue As Object)
+        dgv.CurrentCell = row.Cells(intCol)
+        dgv.CurrentCell.Value = objValue
+        Pump(50)
+    End Sub
+
     Public Function AllControls(ByVal ctl As Control) As List(Of Control)
         Dim lst As New List(Of Control)
         For Each c As Control In ctl.Controls
@@ -70,6 +93,11 @@ Module Harness
         Next
         Return lst
     End Function
+
+    'ダイアログのフォームは使い回されるため、閉じたら応答済みを消す
+    Private Sub Reshown(ByVal sender As Object, ByVal e As EventArgs)
+        If Not CType(sender, Form).Visible Then CType(sender, Form).Tag = Nothing
+    End Sub
 
     Private Sub Tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Tmr.Tick
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
@@ -82,9 +110,13 @@ Module Harness
                     frm.DialogResult = If(Answers.Count > 0, Answers.Dequeue, DialogResult.OK)
                 Case "DialogForm"
                     'フォルダ・ファイルのダイアログ: 選ばれている(FileToPick の)ものを受け入れる
+                    If frm.Tag Is Nothing Then frm.Tag = "seen" : Continue For      '表示の準備を待つ
                     frm.Tag = "answered"
+                    RemoveHandler frm.VisibleChanged, AddressOf Reshown
+                    AddHandler frm.VisibleChanged, AddressOf Reshown
                     Dim ctls = AllControls(frm)
-                    If FileToPick IsNot Nothing Then ctls.OfType(Of ComboBox).First.Text = FileToPick
+                    Dim cmbName = ctls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                    If cmbName IsNot Nothing Then cmbName.Text = FileToPick
                     ctls.OfType(Of Button).First(Function(b) {"OK", "Open", "Save"}.Contains(b.Text)).PerformClick()
                 Case Else
                     If OnDialog IsNot Nothing Then frm.Tag = "answered" : OnDialog(frm)
@@ -146,6 +178,16 @@ Module Files
     Public Function XlsCell(ByVal strPath As String) As String
         Using fs As New FileStream(strPath, FileMode.Open, FileAccess.Read)
             Return New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0).GetRow(0).GetCell(0).StringCellValue
+        End Using
+    End Function
+End Module
+
+Module XlsFiles
+    '.xls の 1 行(行は 0 から)
+    Public Function XlsRow(ByVal strPath As String, ByVal intRow As Integer) As String()
+        Using fs As New FileStream(strPath, FileMode.Open, FileAccess.Read)
+            Dim row = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0).GetRow(intRow)
+            Return Enumerable.Range(0, row.LastCellNum).Select(Function(i) If(row.GetCell(i)?.StringCellValue, "")).ToArray
         End Using
     End Function
 End Module
