@@ -67,7 +67,7 @@ Module Harness
         WriteSettings(strApp, "自動更新チェック", "False")
         Dim frm = Start(strApp)
         frm.Fbdフォルダ.SelectedPath = strData
-        Answers.Enqueue(DialogResult.No)       'サブフォルダは読み込まない
+        If Directory.GetDirectories(strData).Length > 0 Then Answers.Enqueue(DialogResult.No)       'サブフォルダは読み込まない
         frm.TabMAIN.SelectedIndex = If(booFolders, 1, 0)
         If booFolders Then frm.Btnフォルダを開くF.PerformClick() Else frm.Btnフォルダを開く.PerformClick()
         Pump(300)
