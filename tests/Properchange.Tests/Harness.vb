@@ -44,7 +44,10 @@ Module Harness
         Tmr.Start()
         Dim frm As Frm0000MAIN = Global.Properchange.My.MyProject.Forms.Frm0000MAIN
         frm.Show()
-        Pump(500)
+        Dim dtmEnd As Date = Now.AddSeconds(20)
+        Do      '起動処理(Shown)が終わるまで
+            Pump(100)
+        Loop While Pflg処理 AndAlso Now < dtmEnd
         Return frm
     End Function
 
