@@ -83,4 +83,34 @@ Public Class ExcelTest
                   Assert.False(Directory.Exists(Path.Combine(strData, "sub1")))
               End Sub)
     End Sub
+
+    'アクセス日時: チェックありはファイルの日時のまま、なしは Excel の日時を取り込んで更新する
+    <Fact>
+    Public Sub AccessTimeIsImportedOnlyWhenTheCheckBoxIsCleared()
+        RunUI(Sub()
+                  Dim strApp = NewDir(), strData = NewDir(), strXls = Path.Combine(NewDir(), "list.xls")
+                  File.WriteAllText(Path.Combine(strData, "memo.txt"), "memo")
+                  Dim frm = OpenFolder(strApp, strData)
+                  FileToPick = strXls
+                  frm.PstrExcelPath = strXls
+                  frm.F_Excel_Export()
+                  Dim dtm As New Date(2018, 3, 4, 5, 6, 7)
+                  SetCell(strXls, 1, 7, dtm.ToString)
+
+                  frm.Chkアクセス日時.Checked = True
+                  frm.BtnExcelImport.PerformClick()
+                  Pump(300)
+                  Assert.Equal(0, frm.Plng変更数)
+
+                  frm.Chkアクセス日時.Checked = False
+                  frm.BtnExcelImport.PerformClick()
+                  Pump(300)
+                  Assert.Equal(1, frm.Plng変更数)
+                  Answers.Enqueue(DialogResult.Yes)
+                  frm.Btn更新.PerformClick()
+                  Pump(300)
+                  Finish(frm)
+                  Assert.Equal(dtm, File.GetLastAccessTime(Path.Combine(strData, "memo.txt")))
+              End Sub)
+    End Sub
 End Class

@@ -55,4 +55,22 @@ Public Class PropertyEditTest
                   Finish(frm)
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub UnsavedEditsAreSavedBeforeAnotherFolderIsOpened()
+        RunUI(Sub()
+                  Dim strApp = NewDir(), strData = NewDir(), strNext = NewDir()
+                  MakeXls(Path.Combine(strData, "doc.xls"), "旧", "作者")
+                  File.WriteAllText(Path.Combine(strNext, "next.txt"), "x")
+                  Dim frm = OpenFolder(strApp, strData)
+                  Edit(frm.Dgvファイル編集, frm.Dgvファイル編集.Rows(0), 8, "新")
+                  frm.Fbdフォルダ.SelectedPath = strNext
+                  Answers.Enqueue(DialogResult.Yes)
+                  frm.Btnフォルダを開く.PerformClick()
+                  Pump(300)
+                  Assert.Equal("新", XlsSummary(Path.Combine(strData, "doc.xls")).Title)
+                  Assert.Equal("next.txt", frm.Dgvファイル編集.Rows(0).Cells(1).Value)
+                  Finish(frm)
+              End Sub)
+    End Sub
 End Class

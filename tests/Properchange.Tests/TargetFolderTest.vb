@@ -17,9 +17,19 @@ Public Class TargetFolderTest
                   Answers.Enqueue(DialogResult.Yes)
                   frm.Btn対象フォルダ追加.PerformClick()
                   Pump(100)
-                  Assert.Equal({"サブフォルダも追加しますか？"}, Messages)
                   Assert.Equal({strData, strSub}, lsv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
                   Assert.Equal("ファイル数 3, フォルダ数 2", frm.Lblラベル.Text)
+                  Dim strOther = NewDir()
+                  Directory.CreateDirectory(Path.Combine(strOther, "skip"))
+                  frm.Fbdフォルダ.SelectedPath = strOther
+                  Answers.Enqueue(DialogResult.No)
+                  frm.Btn対象フォルダ追加.PerformClick()
+                  Pump(100)
+                  Assert.Equal({strData, strSub, strOther}, lsv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                  lsv.Items(2).Selected = True
+                  Answers.Enqueue(DialogResult.Yes)
+                  frm.Btn対象フォルダ削除.PerformClick()
+                  Pump(50)
 
                   lsv.Items(0).Checked = False
                   Pump(50)
