@@ -407,7 +407,11 @@ Partial Public Class Frm0000MAIN
         End Try
 
         If F_Excel_Export() Then
-            System.Diagnostics.Process.Start(PstrExcelPath)
+            Try
+                System.Diagnostics.Process.Start(PstrExcelPath)
+            Catch ex As Win32Exception
+                Call ZCMESSAGE.M_Msg("Eその他", ex.Message, "")
+            End Try
         End If
     End Sub
 #End Region

@@ -165,7 +165,11 @@ Partial Public Class Frm0000MAIN
 
         If F_Excel_Export2() Then
 
-            System.Diagnostics.Process.Start(PstrExcelPath)
+            Try
+                System.Diagnostics.Process.Start(PstrExcelPath)
+            Catch ex_win32 As System.ComponentModel.Win32Exception
+                ZCMESSAGE.M_Msg("Eその他", ex_win32.Message)
+            End Try
 
         End If
 

@@ -28,7 +28,7 @@ Public Class ExcelTest
 
                   FileToPick = strXls
                   frm.PstrExcelPath = strXls
-                  Assert.True(frm.F_Excel_Export())
+                  frm.BtnExcelExport.PerformClick()       '書き出した .xls を開けないときはメッセージを出して続ける
                   Assert.Equal(38, XlsRow(strXls, 0).Length)
                   Assert.Equal("タイトル", XlsRow(strXls, 0)(8))
 
@@ -62,7 +62,7 @@ Public Class ExcelTest
 
                   FileToPick = strXls
                   frm.PstrExcelPath = strXls
-                  Assert.True(frm.F_Excel_Export2())
+                  frm.BtnExcelExportF.PerformClick()
                   Assert.Equal(7, XlsRow(strXls, 0).Length)
 
                   frm.BtnExcelImportF.PerformClick()
