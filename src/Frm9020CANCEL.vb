@@ -87,7 +87,7 @@ Public Class Frm9020CANCEL
         Try
             Pshrキャンセル = 0
             '初期表示
-            Me.Pgb処理.Maximum = Frm0000MAIN.Pdbl合計ファイル数F
+            Me.Pgb処理.Maximum = DSP.DTDir.Cast(Of DS0000.DTDirRow).Where(Function(DR) DR._01_有効).Sum(Function(DR) New IO.DirectoryInfo(DR._02_フルパス).GetFiles.Length)
             Me.Pgb処理.Value = 0
 
             Me.Pgb処理.Visible = True

@@ -35,9 +35,12 @@ Public Class TargetFolderTest
                   Pump(50)
                   Assert.False(DSP.DTDir(0)._01_有効)
                   Assert.Equal("ファイル数 2, フォルダ数 1", frm.Lblラベル.Text)
+                  File.WriteAllText(Path.Combine(strSub, "d.txt"), "1")        '一覧に載せた後で増えたファイルも読む
+                  Messages.Clear()
                   frm.Btn再読込.PerformClick()
                   Pump(300)
-                  Assert.Equal({"b.txt", "c.txt"}, DSS.DTFile.Rows.Cast(Of DS0000.DTFileRow).Select(Function(r) r._01_現在の名前).OrderBy(Function(s) s))
+                  Assert.Empty(Messages)
+                  Assert.Equal({"b.txt", "c.txt", "d.txt"}, DSS.DTFile.Rows.Cast(Of DS0000.DTFileRow).Select(Function(r) r._01_現在の名前).OrderBy(Function(s) s))
 
                   lsv.Items(1).Selected = True
                   Answers.Enqueue(DialogResult.Yes)
