@@ -529,7 +529,7 @@ Partial Public Class Frm0000MAIN
     '戻値：　なし
     '機能説明：ショートカットキー押下時
     '******************************************************************************
-    Private Sub Frm0000MAIN_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub Frm0000MAIN_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown, Trv仮想フォルダ.KeyDown
         Select Case e.KeyCode
             Case Keys.Delete
                 'フォルダがある場合

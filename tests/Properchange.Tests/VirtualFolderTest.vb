@@ -94,8 +94,8 @@ Public Class VirtualFolderTest
                   frm.Btn仮想フォルダ削除.PerformClick()
                   Assert.Equal(2, DSP.DTSearch.Rows.Count)
 
-                  Answers.Enqueue(DialogResult.Yes)
-                  frm.Btn仮想フォルダ削除.PerformClick()
+                  Answers.Enqueue(DialogResult.Yes)           'ツリーで Delete キー
+                  GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.Trv仮想フォルダ, {New KeyEventArgs(Keys.Delete)})
                   Assert.Equal({"親 を削除しますか？", "親 を削除しますか？"}, Messages)
                   Assert.Empty(frm.Trv仮想フォルダ.Nodes(0).Nodes.Cast(Of TreeNode))
                   Finish(frm)
