@@ -119,7 +119,7 @@ Partial Public Class Frm0000MAIN
         ' to None, the source stays in place.
         Dim De As DragDropEffects = T.DoDragDrop(e.Item, DragDropEffects.All)
         If (De And DragDropEffects.Move) = DragDropEffects.Move Then
-            T.Nodes.Remove(DirectCast(e.Item, TreeNode))
+            DirectCast(e.Item, TreeNode).Remove()
         End If
     End Sub
 
