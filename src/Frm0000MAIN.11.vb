@@ -190,26 +190,26 @@ Partial Public Class Frm0000MAIN
 
                         Dim DTSR() As DS0000.DTSearchRow
                         ' Search rows are keyed by the tree path. The node's own row is recreated
-                        ' under the clone's path and the old row is deleted.
+                        ' under the clone's path, and a move deletes the old row, while a copy keeps it.
                         DTSR = CType(DSP.DTSearch.Select("_00_フルパス='" & F_SQL_STR(SourceNode.FullPath) & "'"), DS0000.DTSearchRow())
 
                         For Each DR As DS0000.DTSearchRow In DTSR
                             If DR._00_フルパス.ToString.Equals(SourceNode.FullPath) Then
                                 DSP.DTSearch.AddDTSearchRow(CloneNode.FullPath, DR._01_名称, DR._02_条件1, DR._03_内容1, DR._04_ANDOR1, DR._05_条件2, DR._06_内容2, DR._07_ANDOR2, DR._08_条件3, DR._09_内容3, DR._10_ANDOR3, DR._11_ANDOR)
-                                DR.Delete()
+                                If e.Effect = DragDropEffects.Move Then DR.Delete()
                                 Exit For
                             End If
                         Next
                         DTSR = Nothing
 
                         ' The trailing backslash limits the match to descendants, so "A\B" does
-                        ' not catch "A\BC". The old prefix is replaced by the clone's path and the
-                        ' rest is kept.
+                        ' not catch "A\BC". Each descendant gets a row under the clone's path, with
+                        ' the rest of its path kept, and only a move deletes the old one.
                         DTSR = CType(DSP.DTSearch.Select("_00_フルパス LIKE '" & F_SQL_STR(SourceNode.FullPath) & "\%'"), DS0000.DTSearchRow())
                         For Each DR As DS0000.DTSearchRow In DTSR
                             If DR._00_フルパス.Substring(0, SourceNode.FullPath.Length).Equals(SourceNode.FullPath) Then
                                 DSP.DTSearch.AddDTSearchRow(CloneNode.FullPath & DR._00_フルパス.Substring(SourceNode.FullPath.Length), DR._01_名称, DR._02_条件1, DR._03_内容1, DR._04_ANDOR1, DR._05_条件2, DR._06_内容2, DR._07_ANDOR2, DR._08_条件3, DR._09_内容3, DR._10_ANDOR3, DR._11_ANDOR)
-                                DR.Delete()
+                                If e.Effect = DragDropEffects.Move Then DR.Delete()
                             End If
                         Next
                     Catch ex As Exception

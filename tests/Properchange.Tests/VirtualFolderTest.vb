@@ -132,17 +132,21 @@ Public Class VirtualFolderTest
     End Sub
 
     <Fact>
-    Public Sub DragAndDropMovesTheFolderUnderTheTarget()
+    Public Sub DragAndDropMovesOrCopiesTheFolderUnderTheTarget()
         RunUI(Sub()
                   Dim strApp = NewDir(), strData = NewDir()
-                  Dim frm = StartWithTarget(strApp, strData, "仮想フォルダ\甲?甲?名前?o?OR???OR???OR?OR", "仮想フォルダ\乙?乙?名前?d?OR???OR???OR?OR")
+                  Dim frm = StartWithTarget(strApp, strData, "仮想フォルダ\甲?甲?名前?o?OR???OR???OR?OR", "仮想フォルダ\乙?乙?名前?d?OR???OR???OR?OR", "仮想フォルダ\丙?丙?名前?m?OR???OR???OR?OR")
                   Dim trv = frm.Trv仮想フォルダ
-                  Dim nodeSource = trv.Nodes(0).Nodes(0), nodeTarget = trv.Nodes(0).Nodes(1)
+                  Dim nodeSource = trv.Nodes(0).Nodes(0), nodeTarget = trv.Nodes(0).Nodes(1), nodeCopied = trv.Nodes(0).Nodes(2)
                   Dim pt = trv.PointToScreen(New Point(nodeTarget.Bounds.X + 2, nodeTarget.Bounds.Y + 2))
                   Dim e As New DragEventArgs(New DataObject(nodeSource), 0, pt.X, pt.Y, DragDropEffects.All, DragDropEffects.Move)
                   GetType(Frm0000MAIN).GetMethod("Trv仮想フォルダ_DragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {trv, e})
                   Assert.Equal("甲", nodeTarget.Nodes(0).Text)
-                  Assert.Equal({"仮想フォルダ\乙", "仮想フォルダ\乙\甲"}, DSP.DTSearch.Select("", "_00_フルパス").Select(Function(r) CStr(r(0))).ToArray)
+                  'Ctrl を押したままならコピー: 元のフォルダと条件も残る
+                  pt = trv.PointToScreen(New Point(nodeTarget.Bounds.X + 2, nodeTarget.Bounds.Y + 2))
+                  e = New DragEventArgs(New DataObject(nodeCopied), 8, pt.X, pt.Y, DragDropEffects.All, DragDropEffects.Copy)
+                  GetType(Frm0000MAIN).GetMethod("Trv仮想フォルダ_DragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {trv, e})
+                  Assert.Equal({"仮想フォルダ\丙", "仮想フォルダ\乙", "仮想フォルダ\乙\丙", "仮想フォルダ\乙\甲"}, DSP.DTSearch.Select("").Select(Function(r) CStr(r(0))).OrderBy(Function(x) x, StringComparer.Ordinal).ToArray)
                   Finish(frm)
               End Sub)
     End Sub
