@@ -401,10 +401,10 @@ Public Class Frm0010SEARCH
                 ' Select compares under the table's CaseSensitive setting, so this keeps only
                 ' exact matches.
                 If DTSearchRow._00_フルパス.ToString.Equals(strFullPath) Then
-                    ' New mode rejects any exact match. Edit mode lets one match pass, because the
-                    ' row being edited has this very path when the name is unchanged. A second
-                    ' match is a duplicate.
-                    If (Pshrモード = CShort(0) And I_RETURN_COUNT = 0) Or (Pshrモード = CShort(1) And I_RETURN_COUNT = 1) Then
+                    ' New mode rejects any exact match. Edit mode lets one match pass only when the
+                    ' name is unchanged, because the row being edited then has this very path. A
+                    ' match under a new name is another folder, and a second match is a duplicate.
+                    If (Pshrモード = CShort(0) And I_RETURN_COUNT = 0) Or (Pshrモード = CShort(1) And (I_RETURN_COUNT = 1 Or Not strFullPath.Equals(PstrFullPath))) Then
                         Txt名称.Focus()
                         ZCMESSAGE.M_Msg("Eその他", "指定された名前は既に存在します。別の名前を指定してください。", "")
                         Exit Sub

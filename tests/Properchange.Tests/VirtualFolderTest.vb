@@ -67,10 +67,26 @@ Public Class VirtualFolderTest
     Public Sub EditedFolderCombinesTwoConditionsWithAnd()
         RunUI(Sub()
                   Dim strApp = NewDir(), strData = NewDir()
-                  Dim frm = StartWithTarget(strApp, strData, "仮想フォルダ\全部?全部?名前?o?OR???OR???OR?OR")
+                  Dim frm = StartWithTarget(strApp, strData, "仮想フォルダ\全部?全部?名前?o?OR???OR???OR?OR", "仮想フォルダ\他?他?名前?x?OR???OR???OR?OR")
                   frm.Trv仮想フォルダ.SelectedNode = frm.Trv仮想フォルダ.Nodes(0).Nodes(0)
                   Pump(50)
                   Assert.Equal({"doc.xls", "memo.txt"}, GridNames(frm))
+
+                  '隣のフォルダと同じ名前には変えられない(メッセージに答えられるよう、登録はタイマーの外で押す)
+                  OnDialog = Sub(f)
+                                 Dim frmS = CType(f, Frm0010SEARCH)
+                                 frmS.Txt名称.Text = "他"
+                                 frmS.BeginInvoke(Sub()
+                                                      frmS.OK_Button.PerformClick()
+                                                      frmS.Cancel_Button.PerformClick()
+                                                  End Sub)
+                             End Sub
+                  frm.Btn仮想フォルダ編集.PerformClick()
+                  Pump(100)
+                  Assert.Equal({"指定された名前は既に存在します。別の名前を指定してください。"}, Messages)
+                  Assert.Equal({"仮想フォルダ\全部", "仮想フォルダ\他"}, DSP.DTSearch.Rows.Cast(Of DS0000.DTSearchRow).Select(Function(r) r._00_フルパス))
+                  frm.Trv仮想フォルダ.SelectedNode = frm.Trv仮想フォルダ.Nodes(0).Nodes(0)
+                  Pump(50)
 
                   OnDialog = FillSearch("報告", "名前", {"o"}, "タイトル", {"報告"}, True)
                   frm.Btn仮想フォルダ編集.PerformClick()
