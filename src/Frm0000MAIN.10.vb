@@ -219,13 +219,15 @@ Partial Public Class Frm0000MAIN
             S_Trv仮想_Expand(inpForm.PstrFullPath)
 
         End If
+        inpForm.Dispose()
     End Sub
 
     ''' <summary>
     ''' 仮想フォルダ検索グリッド削除
     ''' </summary>
     Private Sub S_Trv仮想フォルダ_Delete()
-        If IsNothing(Trv仮想フォルダ.SelectedNode) Then
+        ' The root node is never deleted, as for the buttons and menu items.
+        If IsNothing(Trv仮想フォルダ.SelectedNode) OrElse IsNothing(Trv仮想フォルダ.SelectedNode.Parent) Then
             Exit Sub
         End If
         If M_Msg("Qその他2", Trv仮想フォルダ.SelectedNode.Text & " を削除しますか？", "") <> MsgBoxResult.Yes Then

@@ -114,6 +114,13 @@ Public Class VirtualFolderTest
                   GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.Trv仮想フォルダ, {New KeyEventArgs(Keys.Delete)})
                   Assert.Equal({"親 を削除しますか？", "親 を削除しますか？"}, Messages)
                   Assert.Empty(frm.Trv仮想フォルダ.Nodes(0).Nodes.Cast(Of TreeNode))
+
+                  '最上位の「仮想フォルダ」は消せない
+                  frm.Trv仮想フォルダ.SelectedNode = frm.Trv仮想フォルダ.Nodes(0)
+                  Answers.Enqueue(DialogResult.Yes)
+                  GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.Trv仮想フォルダ, {New KeyEventArgs(Keys.Delete)})
+                  Assert.Equal(2, Messages.Count)
+                  Assert.Equal(1, frm.Trv仮想フォルダ.Nodes.Count)
                   Finish(frm)
                   Assert.DoesNotContain("<S>", File.ReadAllText(Path.Combine(strApp, "Properchange_Search.xml")))
               End Sub)
