@@ -11,6 +11,7 @@ Partial Public Class Frm0000MAIN
         Dim objDSOpr As New DSOFile.OleDocumentProperties
         Dim DRTarget As DS0000.DTFileRow
         Dim strPath As String
+        Dim WriteBlock As Boolean = False
 
         S_ラベル_Disp("プロパティ編集中")
         Me.Dgvファイル検索.SuspendLayout()
@@ -43,12 +44,11 @@ Partial Public Class Frm0000MAIN
             strPath = DRTarget(0) + DRTarget(1)
             If File.Exists(strPath) Then
 
-                Dim WriteBlock As Boolean = False
                 Dim FA As FileAttributes = System.IO.File.GetAttributes(strPath)
 
                 If (FA And FileAttributes.ReadOnly) > 0 Then
                     ' Xor clears ReadOnly only because the check above proved that bit set.
-                    ' WriteBlock records that it must be put back.
+                    ' WriteBlock records that it must be put back, here or in Finally.
                     System.IO.File.SetAttributes(strPath, FA Xor FileAttributes.ReadOnly)
                     WriteBlock = True
                 End If
@@ -90,6 +90,7 @@ Partial Public Class Frm0000MAIN
                 If WriteBlock = True Then
                     ' Read-only is restored before any rename, so the moved file keeps it.
                     System.IO.File.SetAttributes(strPath, System.IO.File.GetAttributes(strPath) Or FileAttributes.ReadOnly)
+                    WriteBlock = False
                 End If
 
                 If intCol = 2 Or intCol = 3 Then
@@ -136,6 +137,8 @@ Partial Public Class Frm0000MAIN
             ' Also runs when an error left the document open; the normal path has already closed
             ' it.
             objDSOpr.Close(False)
+            ' A write that failed above left the file writable, so read-only is put back here.
+            If WriteBlock = True Then System.IO.File.SetAttributes(strPath, System.IO.File.GetAttributes(strPath) Or FileAttributes.ReadOnly)
 
             Me.Dgvファイル検索.ResumeLayout()
             S_ラベル_Disp("")
