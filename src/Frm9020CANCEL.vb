@@ -389,9 +389,8 @@ Public Class Frm9020CANCEL
                                     End If
                                 Next
                             Catch ex As Exception
-                                For i As Integer = 8 To 16
-                                    DataR(i) = String.Empty
-                                Next
+                                ' A failed write is shown, and the row's edits stay pending.
+                                ZCMESSAGE.M_Msg("Eその他", ex.Message, "")
                             Finally
                                 Dso.Close()
                             End Try
