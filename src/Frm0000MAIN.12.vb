@@ -24,9 +24,9 @@ Partial Public Class Frm0000MAIN
 
                 Dim selectdirinfo As New DirectoryInfo(Fbdフォルダ.SelectedPath)
 
-                ' The current sort is captured before the reload so it can be reapplied to the new
-                ' data.
-                column = Dgvフォルダ編集.SortedColumn.Index
+                ' The current sort, if any, is captured before the reload so it can be reapplied to
+                ' the new data.
+                If Dgvフォルダ編集.SortedColumn IsNot Nothing Then column = Dgvフォルダ編集.SortedColumn.Index
                 direction = Dgvフォルダ編集.SortOrder
 
                 S_ラベル_Disp("対象フォルダ読込中")
@@ -90,7 +90,7 @@ Partial Public Class Frm0000MAIN
                 DSF = CType(DSFE.Copy, DS0000)
                 Dgvフォルダ編集.DataSource = DSF.DTFolder
 
-                If IsNothing(column) Or IsNothing(direction) Then
+                If direction = SortOrder.None Then
                     Dgvフォルダ編集.Sort(Dgvフォルダ編集.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
                 Else
                     ' SortOrder is Ascending=1 and Descending=2, while ListSortDirection is
