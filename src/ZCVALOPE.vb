@@ -59,6 +59,8 @@ Module ZCVALOPE
         Dim ww_Cut As String         '加算用
 
         ww_Int = 0
+        strArg3 = strArg1                                   '上限に達しなければ全体を返す
+        strArg4 = String.Empty
 
         '1文字ずつ、shrArg2に達するまでカウント
         For ww_Cnt = 0 To Len(strArg1) - 1          '第1引数
