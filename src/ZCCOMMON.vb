@@ -89,9 +89,9 @@ L0:
             Else
                 .Connection = ObjCN
             End If
-            ' The shared transaction must be attached here too, or a select run while an update
-            ' sequence is pending fails on the same connection.
-            If Not PobjSQLTrans Is Nothing Then
+            ' The shared transaction must be attached here too when it belongs to this connection,
+            ' or a select run while an update sequence is pending fails on the same connection.
+            If Not PobjSQLTrans Is Nothing AndAlso PobjSQLTrans.Connection Is .Connection Then
                 .Transaction = PobjSQLTrans
             End If
             .CommandType = CommandType.Text
@@ -143,7 +143,7 @@ L1:
             .CommandText = strSQL
             '
             If (shrTrans = 1) Or (shrTrans = 2) Or (shrTrans = 3) And PobjSQLTrans Is Nothing Then
-                PobjSQLTrans = PobjSQLConnect.BeginTransaction()
+                PobjSQLTrans = .Connection.BeginTransaction()           '命令と同じ接続で開始
             End If
             ' Every nonzero code enlists the command in the shared transaction, because OleDb
             ' rejects a command on a connection that has a pending transaction unless it carries
