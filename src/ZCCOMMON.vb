@@ -277,9 +277,9 @@ L0:
     End Sub
     '
     Public Sub C_XML_Read()
+        Dim XrDoc As System.Xml.XmlReader = Nothing
         Try
             Dim XrSetReader As System.Xml.XmlReaderSettings = New System.Xml.XmlReaderSettings
-            Dim XrDoc As System.Xml.XmlReader
             Dim Str仮 As String
             Dim PicInt件数 As Integer
             'XMLファイルの読込
@@ -316,6 +316,8 @@ L0:
             XrDoc.Close()
         Catch oExcept As System.Exception
             M_Msg("Cその他", oExcept.Message, System.Reflection.MethodBase.GetCurrentMethod().Name)
+        Finally
+            If Not IsNothing(XrDoc) Then XrDoc.Close()
         End Try
     End Sub
     '
