@@ -197,6 +197,7 @@ Partial Public Class Frm0000MAIN
             S_Trv仮想_Expand(inpForm.PstrFullPath)
 
         End If
+        inpForm.Dispose()
 
     End Sub
 

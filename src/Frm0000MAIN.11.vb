@@ -291,6 +291,7 @@ Partial Public Class Frm0000MAIN
 #Region "Btnフォルダを開く"
     Private Sub Btnフォルダを開く_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnフォルダを開く.Click
         Dim DIR As DirectoryInfo
+        Dim Frm9020 As Frm9020CANCEL = Nothing
         If Plng変更数 > 0 Then
             If ZCMESSAGE.M_Msg("Qその他2", "プロパティの変更を保存しますか？", "") = MsgBoxResult.Yes Then
                 ' If saving fails, the folder change is abandoned so the edits are not lost.
@@ -309,7 +310,8 @@ Partial Public Class Frm0000MAIN
 
                 If DIR.GetDirectories.Length > 0 Then
                     If ZCMESSAGE.M_Msg("Qその他1", "サブフォルダ内のファイルも読み込みますか？", "") = MsgBoxResult.Yes Then
-                        With New Frm9020CANCEL
+                        Frm9020 = New Frm9020CANCEL
+                        With Frm9020
                             .PstrDirPath = DIR.FullName
                             ' Mode 3 is used when subfolders are included and mode 2 for the
                             ' chosen folder only. The progress maximum is the number of files that
@@ -322,7 +324,8 @@ Partial Public Class Frm0000MAIN
                             .ShowDialog()
                         End With
                     Else
-                        With New Frm9020CANCEL
+                        Frm9020 = New Frm9020CANCEL
+                        With Frm9020
                             .PstrDirPath = DIR.FullName
                             .Pshr処理 = 2
                             .Pgb処理.Maximum = DIR.GetFiles.Length
@@ -333,7 +336,8 @@ Partial Public Class Frm0000MAIN
                         End With
                     End If
                 Else
-                    With New Frm9020CANCEL
+                    Frm9020 = New Frm9020CANCEL
+                    With Frm9020
                         .PstrDirPath = DIR.FullName
                         .Pshr処理 = 2
                         .Pgb処理.Maximum = DIR.GetFiles.Length
@@ -355,8 +359,12 @@ Partial Public Class Frm0000MAIN
             Catch ex As Exception
                 ZCMESSAGE.M_Msg("Cその他", ex.Message, System.Reflection.MethodBase.GetCurrentMethod().Name)
             Finally
-                Frm9020CANCEL.Pgb処理.Visible = False
-                Frm9020CANCEL.Close()
+                ' The dialog shown above, if any, is closed and released.
+                If Frm9020 IsNot Nothing Then
+                    Frm9020.Pgb処理.Visible = False
+                    Frm9020.Close()
+                    Frm9020.Dispose()
+                End If
                 Dgvファイル編集.ResumeLayout()
                 S_ラベル_Disp("")
             End Try

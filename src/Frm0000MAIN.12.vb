@@ -17,6 +17,7 @@ Partial Public Class Frm0000MAIN
 
         If Fbdフォルダ.ShowDialog = Windows.Forms.DialogResult.OK Then
 
+            Dim Frm9020 As Frm9020CANCEL = Nothing
             Try
 
                 Dim column As Integer
@@ -49,7 +50,8 @@ Partial Public Class Frm0000MAIN
 
                     GetSubfolders(selectdirinfo.FullName, alist)
 
-                    With New Frm9020CANCEL
+                    Frm9020 = New Frm9020CANCEL
+                    With Frm9020
 
                         .PstrDirPath = selectdirinfo.FullName
                         .Pshr処理 = 7
@@ -66,7 +68,8 @@ Partial Public Class Frm0000MAIN
 
                     Pshr処理 = 6
 
-                    With New Frm9020CANCEL
+                    Frm9020 = New Frm9020CANCEL
+                    With Frm9020
 
                         .PstrDirPath = selectdirinfo.FullName
                         .Pshr処理 = 6
@@ -104,8 +107,12 @@ Partial Public Class Frm0000MAIN
                 ZCMESSAGE.M_Msg("Cその他", ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
             Finally
 
-                Frm9020CANCEL.Pgb処理.Visible = False
-                Frm9020CANCEL.Close()
+                ' The dialog shown above, if any, is closed and released.
+                If Frm9020 IsNot Nothing Then
+                    Frm9020.Pgb処理.Visible = False
+                    Frm9020.Close()
+                    Frm9020.Dispose()
+                End If
 
                 Dgvフォルダ編集.ResumeLayout()
 

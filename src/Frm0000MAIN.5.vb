@@ -348,6 +348,7 @@ Partial Public Class Frm0000MAIN
         ' ShowDialog blocks until the dialog closes, so the check below runs only after saving
         ' finishes or is cancelled.
         Frm9020.ShowDialog()
+        Frm9020.Dispose()
 
         S_ファイル編集_Check(False)
 
@@ -378,6 +379,7 @@ Partial Public Class Frm0000MAIN
         ' ShowDialog blocks until the dialog closes, so the check and the sort restore run only
         ' after saving finishes or is cancelled.
         Frm9020.ShowDialog()
+        Frm9020.Dispose()
 
         S_フォルダ編集_Check(False)
         ' SortOrder is a value type, so IsNothing(CSDR) is always False. This branch is taken only
