@@ -131,6 +131,7 @@ Partial Public Class Frm0000MAIN
             Win = SC.ActiveWindow()
             Win.FreezePanes = True
             MRComObject(FormatRange)
+            MRComObject(SC)
 
             FormatRange = RC1("B:AL")
             SC = FormatRange.EntireColumn

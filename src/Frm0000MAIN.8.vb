@@ -121,6 +121,7 @@ Partial Public Class Frm0000MAIN
             DSBV = DSBA.ActiveWindow
             DSBV.FreezePanes = True
             MRComObject(R1)
+            MRComObject(DSBA)
 
             '//列幅を自動調整
             R1 = Co("B:G")
