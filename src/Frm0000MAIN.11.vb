@@ -447,7 +447,7 @@ Partial Public Class Frm0000MAIN
             WstrFILE = WstrPath(WstrPath.Length - 1)
         End If
         Ofdファイル.FileName = WstrFILE
-        Ofdファイル.InitialDirectory = PstrExcelPath
+        Ofdファイル.InitialDirectory = IO.Path.GetDirectoryName(PstrExcelPath)
         Ofdファイル.Filter = "Microsoft Office Excel ファイル(*.xls)|*.xls"
 
         If Ofdファイル.ShowDialog = Windows.Forms.DialogResult.OK Then

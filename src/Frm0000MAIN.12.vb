@@ -206,7 +206,7 @@ Partial Public Class Frm0000MAIN
         End If
 
         Ofdファイル.FileName = fnamewoext
-        Ofdファイル.InitialDirectory = PstrExcelPath
+        Ofdファイル.InitialDirectory = IO.Path.GetDirectoryName(PstrExcelPath)
         Ofdファイル.Filter = "Microsoft Office Excel ファイル(*.xls)|*.xls"
 
         If Ofdファイル.ShowDialog() = Windows.Forms.DialogResult.OK Then

@@ -187,7 +187,7 @@ Partial Public Class Frm0000MAIN
                 STR_Path = P_File(P_File.Length - 1)
             End If
             Sfdファイル.FileName = STR_Path
-            Sfdファイル.InitialDirectory = PstrExcelPath
+            Sfdファイル.InitialDirectory = IO.Path.GetDirectoryName(PstrExcelPath)
             Sfdファイル.Filter = "Microsoft Office Excel ファイル(*.xls)|*.xls"
             ' Only a save updates PstrExcelPath for the next export.
             If Sfdファイル.ShowDialog = DialogResult.OK Then

@@ -209,7 +209,7 @@ Partial Public Class Frm0000MAIN
             End If
 
             Sfdファイル.FileName = FILENAME
-            Sfdファイル.InitialDirectory = PstrExcelPath
+            Sfdファイル.InitialDirectory = IO.Path.GetDirectoryName(PstrExcelPath)
             Sfdファイル.Filter = "Microsoft Office Excel ファイル(*.xls)|*.xls"
 
             If Sfdファイル.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
