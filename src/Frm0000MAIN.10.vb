@@ -488,7 +488,7 @@ Partial Public Class Frm0000MAIN
             Pflg処理 = True
             ' Removes the characters Windows does not allow in file names, so "a:b?c" becomes
             ' "abc".
-            dgv.CurrentCell.Value = dgv.CurrentCell.Value.ToString.Replace("\", String.Empty).Replace("/", String.Empty).Replace(":", String.Empty).Replace("*", String.Empty).Replace("?", String.Empty).Replace("<", String.Empty).Replace(">", String.Empty).Replace("|", String.Empty)
+            dgv.CurrentCell.Value = dgv.CurrentCell.Value.ToString.Replace("\", String.Empty).Replace("/", String.Empty).Replace(":", String.Empty).Replace("*", String.Empty).Replace("?", String.Empty).Replace("<", String.Empty).Replace(">", String.Empty).Replace("|", String.Empty).Replace(Chr(34), String.Empty)
             Pflg処理 = False
         End If
 

@@ -488,7 +488,7 @@ Partial Public Class Frm0000MAIN
         If e.ColumnIndex = 2 Or e.ColumnIndex = 3 Then
             Pflg処理 = True
             ' Columns 2 and 3 lose characters that Windows does not allow in file names.
-            Dgv.CurrentCell.Value = Dgv.CurrentCell.Value.ToString().Replace("\", String.Empty).Replace("/", String.Empty).Replace(":", String.Empty).Replace("*", String.Empty).Replace("?", String.Empty).Replace("<", String.Empty).Replace(">", String.Empty).Replace("|", String.Empty)
+            Dgv.CurrentCell.Value = Dgv.CurrentCell.Value.ToString().Replace("\", String.Empty).Replace("/", String.Empty).Replace(":", String.Empty).Replace("*", String.Empty).Replace("?", String.Empty).Replace("<", String.Empty).Replace(">", String.Empty).Replace("|", String.Empty).Replace(Chr(34), String.Empty)
             Pflg処理 = False
         End If
         If e.ColumnIndex = 3 Then

@@ -244,7 +244,7 @@ Partial Public Class Frm0000MAIN
             Next
         End If
 
-        ' Column 2 holds the new name. The characters \ / : * ? < > | are removed because Windows
+        ' Column 2 holds the new name. The characters \ / : * ? " < > | are removed because Windows
         ' does not allow them in folder names.
         If e.ColumnIndex = 2 Then
             ' Writing the cleaned value raises CellValueChanged again. The flag makes that nested
@@ -258,7 +258,8 @@ Partial Public Class Frm0000MAIN
                                         .Replace("?", String.Empty) _
                                         .Replace("<", String.Empty) _
                                         .Replace(">", String.Empty) _
-                                        .Replace("|", String.Empty)
+                                        .Replace("|", String.Empty) _
+                                        .Replace(Chr(34), String.Empty)
             Pflg処理 = False
         End If
 
