@@ -149,7 +149,7 @@ Partial Public Class Frm0000MAIN
 
         S_ラベル_Disp("")
 
-        Dgvファイル編集.Focus()
+        Dgvフォルダ編集.Focus()
 
     End Sub
 
