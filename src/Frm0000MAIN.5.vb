@@ -98,8 +98,8 @@ Partial Public Class Frm0000MAIN
             Dim DTDw As Properchange.DS0000.DTDirRow = Nothing
             For Each DTD As Properchange.DS0000.DTDirRow In DTDR
                 ' The Select filter only narrows the rows. This loop then requires an exact,
-                ' case-sensitive match on the path as it was passed in.
-                If DTD._02_フルパス.Equals(StrFullPath) Then
+                ' case-sensitive match on the full path as it is stored.
+                If DTD._02_フルパス.Equals(DirInf.FullName) Then
                     DTDw = DTD : Exit For
                 End If
             Next
