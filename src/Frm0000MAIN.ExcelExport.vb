@@ -1,5 +1,4 @@
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
 #Region "変数定義"
 

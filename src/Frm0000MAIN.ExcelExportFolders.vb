@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
 	''' <summary>
 	''' Builds a sheet from DSF.DTFolder in a new Excel workbook and asks where to save it. Returns

@@ -3,7 +3,6 @@ Option Explicit On
 Imports System.IO
 
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
     Public Sub S_Excel_Import()
         Dim EXCEL_APP = CreateObject("Excel.Application")

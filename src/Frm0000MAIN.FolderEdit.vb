@@ -3,7 +3,6 @@ Option Explicit On
 Imports System.IO
 
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
     Private Sub Btnフォルダを開くF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnフォルダを開くF.Click
 

@@ -5,7 +5,6 @@ Imports System.IO
 Imports DSOFile
 Imports System.Reflection
 Partial Public Class Frm0000MAIN
-    Inherits Form
 
     '******************************************************************************
     '機能：　初期起動処理

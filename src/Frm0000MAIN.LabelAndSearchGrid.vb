@@ -1,5 +1,4 @@
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>ラベルを更新する</summary>
     Sub S_ラベル_Disp(Optional ByVal Str文字 As String = "")

@@ -2,7 +2,6 @@ Imports Microsoft.Win32
 Imports System.ComponentModel
 Imports DSOFile
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
 
 

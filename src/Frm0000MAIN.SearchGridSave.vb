@@ -3,7 +3,6 @@ Option Explicit ON
 Imports System.IO
 
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
     Private Function F_検索グリッド_SAVE(ByVal intCol As Integer, _
                                          ByVal intRow As Integer) As Boolean

@@ -2,7 +2,6 @@ Imports System.IO
 Imports System.ComponentModel
 
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
 #Region "Treeview"
 #Region "Trv仮想フォルダ_AfterSelect"

@@ -1,5 +1,4 @@
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
     '******************************************************************************
     '機能：　ソフトウェアの更新確認

@@ -5,7 +5,6 @@ Imports System.IO
 Imports System.Reflection
 
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
     '処理
 

@@ -3,7 +3,6 @@ Option Explicit On
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Frm0000MAIN
-    Inherits System.Windows.Forms.Form
 
     'Windows フォーム デザイナーで必要です。
     Private components As System.ComponentModel.IContainer
