@@ -32,10 +32,9 @@ Public Class Frm9020CANCEL
     End Sub
 
     ''' <summary>
-    ''' The handler name does not matter because of Handles Me.Load. Double buffering limits flicker
-    ''' when DoEvents repaints the bar after every item.
+    ''' Double buffering limits flicker when DoEvents repaints the bar after every item.
     ''' </summary>
-    Private Sub Frm0030HIGHLIGHT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm9020CANCEL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         '描画の改善
         Me.SetStyle(ControlStyles.ResizeRedraw Or _
                     ControlStyles.DoubleBuffer Or _
@@ -212,14 +211,14 @@ Public Class Frm9020CANCEL
         Next
     End Sub
 
-    Public Sub S_Excel_Import(ByVal objData As Object(,), ByVal i As Long)
+    Public Sub S_Excel_Import(ByVal objData As Object(,), ByVal lngRow As Long)
         Dim j As Integer
         Dim strファイル As String = String.Empty
         Dim afi As IO.FileInfo = Nothing
         j = 0
         Try
 
-            For j = 1 To i
+            For j = 1 To lngRow
                 If Pshrキャンセル <> 0 Then Exit Sub
                 ' Columns 1 and 2 are joined with no separator added, so column 1 must end with
                 ' "\". For example, "C:\docs\" and "a.xlsx" give "C:\docs\a.xlsx".
@@ -250,14 +249,14 @@ Public Class Frm9020CANCEL
             ZCMESSAGE.M_Msg("Cその他", ex.Message, Reflection.MethodBase.GetCurrentMethod().Name)
         End Try
     End Sub
-    Public Sub S_Excel_Import2(ByVal objData As Object(,), ByVal i As Long)
+    Public Sub S_Excel_Import2(ByVal objData As Object(,), ByVal lngRow As Long)
         Dim j As Integer
         Dim strファイル As String = String.Empty
         Dim afi As IO.DirectoryInfo = Nothing
         j = 0
         Try
 
-            For j = 1 To i
+            For j = 1 To lngRow
                 If Pshrキャンセル <> 0 Then Exit Sub
                 strファイル = ZCVALOPE.V_ToStr(objData(j, 1), False) & ZCVALOPE.V_ToStr(objData(j, 2), False)
                 If Directory.Exists(strファイル) = True Then
