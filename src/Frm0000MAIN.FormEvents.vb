@@ -15,11 +15,11 @@ Partial Public Class Frm0000MAIN
     Private Sub Frm0000MAIN_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim objDSO As OleDocumentProperties
         Dim dv As DataView
-        Dim sglWidth() As String
-        Dim sglDisplayIndexStr() As String
-        Dim sglWidthS() As String
-        Dim sglDisplayIndexStrS() As String
-        Dim sglWidthF() As String
+        Dim strDisplayIndex() As String
+        Dim strDisplayIndexS() As String
+        Dim strWidth() As String
+        Dim strWidthD() As String
+        Dim strWidthDF() As String
 
         ' Double buffering, with all painting done in WM_PAINT, reduces flicker. ResizeRedraw
         ' repaints the whole form on every resize.
@@ -172,45 +172,45 @@ Partial Public Class Frm0000MAIN
         Next
 
         '仮想フォルダ列表示順
-        Dim WidthStr As String
-        WidthStr = V_ToStr(C_Set_Get("タイトル表示順仮想"), False)
-        sglWidth = WidthStr.Split(","c)
+        Dim DisplayIndexStr As String
+        DisplayIndexStr = V_ToStr(C_Set_Get("タイトル表示順仮想"), False)
+        strDisplayIndex = DisplayIndexStr.Split(","c)
         ' The restore runs only when there are exactly 38 entries, one per column, read by
         ' column.Index. A missing setting splits to one element and is skipped, leaving the
         ' designer layout.
-        If sglWidth.Length = 38 Then
+        If strDisplayIndex.Length = 38 Then
             For Each column As DataGridViewColumn In Dgvファイル検索.Columns
-                column.DisplayIndex = V_ToInt(sglWidth(column.Index))
+                column.DisplayIndex = V_ToInt(strDisplayIndex(column.Index))
             Next
         End If
 
         '編集フォルダ列表示順
-        Dim DisplayIndexStr As String
-        DisplayIndexStr = V_ToStr(C_Set_Get("タイトル表示順編集"), False)
-        sglDisplayIndexStr = DisplayIndexStr.Split(","c)
-        If sglDisplayIndexStr.Length = 38 Then
+        Dim DisplayIndexStrS As String
+        DisplayIndexStrS = V_ToStr(C_Set_Get("タイトル表示順編集"), False)
+        strDisplayIndexS = DisplayIndexStrS.Split(","c)
+        If strDisplayIndexS.Length = 38 Then
             For Each column As DataGridViewColumn In Dgvファイル編集.Columns
-                column.DisplayIndex = V_ToInt(sglDisplayIndexStr(column.Index))
+                column.DisplayIndex = V_ToInt(strDisplayIndexS(column.Index))
             Next
         End If
 
         '仮想フォルダ列幅
-        Dim WidthStrS As String
-        WidthStrS = V_ToStr(C_Set_Get("タイトル幅仮想"), False)
-        sglWidthS = WidthStrS.Split(","c)
-        If sglWidthS.Length = 38 Then
+        Dim WidthStr As String
+        WidthStr = V_ToStr(C_Set_Get("タイトル幅仮想"), False)
+        strWidth = WidthStr.Split(","c)
+        If strWidth.Length = 38 Then
             For Each column As DataGridViewColumn In Dgvファイル検索.Columns
-                column.Width = V_ToInt(sglWidthS(column.Index))
+                column.Width = V_ToInt(strWidth(column.Index))
             Next
         End If
 
         '編集フォルダ列幅
-        Dim DisplayIndexStrS As String
-        DisplayIndexStrS = V_ToStr(C_Set_Get("タイトル幅編集"), False)
-        sglDisplayIndexStrS = DisplayIndexStrS.Split(","c)
-        If sglDisplayIndexStrS.Length = 38 Then
+        Dim WidthStrD As String
+        WidthStrD = V_ToStr(C_Set_Get("タイトル幅編集"), False)
+        strWidthD = WidthStrD.Split(","c)
+        If strWidthD.Length = 38 Then
             For Each column As DataGridViewColumn In Dgvファイル編集.Columns
-                column.Width = V_ToInt(sglDisplayIndexStrS(column.Index))
+                column.Width = V_ToInt(strWidthD(column.Index))
             Next
         End If
 
@@ -239,13 +239,13 @@ Partial Public Class Frm0000MAIN
 
 
         '編集フォルダ列幅
-        Dim WidthStrF As String
-        WidthStrF = V_ToStr(C_Set_Get("タイトル幅フォルダ編集"), False)
-        sglWidthF = WidthStrF.Split(","c)
+        Dim WidthStrDF As String
+        WidthStrDF = V_ToStr(C_Set_Get("タイトル幅フォルダ編集"), False)
+        strWidthDF = WidthStrDF.Split(","c)
         ' The folder edit grid uses its own count of 7 widths, one per column by column.Index.
-        If sglWidthF.Length = 7 Then
+        If strWidthDF.Length = 7 Then
             For Each column As DataGridViewColumn In Dgvフォルダ編集.Columns
-                column.Width = V_ToInt(sglWidthF(column.Index))
+                column.Width = V_ToInt(strWidthDF(column.Index))
             Next
         End If
 

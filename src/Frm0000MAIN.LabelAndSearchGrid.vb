@@ -39,9 +39,8 @@ Partial Public Class Frm0000MAIN
 
                 Case 3
 
-                    ' Declared Long despite its prefix, so the running sum is not limited to the
-                    ' Integer range.
-                    Dim Int合計ファイル数 As Long = 0
+                    ' Long, so the running sum is not limited to the Integer range.
+                    Dim Lng合計ファイル数 As Long = 0
                     Dim Dbl合計ファイルサイズ As Double = 0
 
                     Dim Rowサイズ As DS0000.DTDirRow
@@ -50,16 +49,16 @@ Partial Public Class Frm0000MAIN
                     For Each Rowサイズ In DSP.DTDir.Rows
                         If Rowサイズ._01_有効 Then
                             Dbl合計ファイルサイズ += Rowサイズ._03_合計サイズ
-                            Int合計ファイル数 += Rowサイズ._04_ファイル数
+                            Lng合計ファイル数 += Rowサイズ._04_ファイル数
                         End If
                     Next
 
                     ' Kept in a public field so other code can read the last tab-3 total without
                     ' recounting.
-                    Pdbl合計ファイル数F = Int合計ファイル数
+                    Pdbl合計ファイル数F = Lng合計ファイル数
                     ' The folder count comes from the checked list items, not from the flagged
                     ' DTDir rows summed above, so the two figures can come from different sets.
-                    Lblラベル.Text = "ファイル数 " & Int合計ファイル数.ToString & ", フォルダ数 " & Lsv対象フォルダ.CheckedItems.Count.ToString
+                    Lblラベル.Text = "ファイル数 " & Lng合計ファイル数.ToString & ", フォルダ数 " & Lsv対象フォルダ.CheckedItems.Count.ToString
                     Lblラベル2.Text = ZCVALOPE.V_ToSize(Dbl合計ファイルサイズ, 0)
             End Select
 
