@@ -15,9 +15,9 @@ Partial Public Class Frm0000MAIN
         Dim V As Boolean
         Dim DSBA As Object
         Dim DSBV As Object
-        Dim lngApp As Object = CreateObject("Excel.Application")
+        Dim objApp As Object = CreateObject("Excel.Application")
         Dim DSBK As Object
-        Dim OBWB As Object = lngApp.Workbooks
+        Dim OBWB As Object = objApp.Workbooks
         DSBK = OBWB.Add
         Dim BoItem As Object
         Dim Bo As Object
@@ -43,7 +43,7 @@ Partial Public Class Frm0000MAIN
         V = True
         S_ラベル_Disp("ExcelExport中")
         Try
-            V = lngApp.DisplayAlerts
+            V = objApp.DisplayAlerts
             '-----------------------
             ReDim strData(DSF.DTFolder.Rows.Count, DSF.DTFolder.Columns.Count - 1)
 
@@ -195,7 +195,7 @@ Partial Public Class Frm0000MAIN
 
             ' With alerts off, saving over an existing file in Close does not raise an Excel
             ' prompt.
-            lngApp.DisplayAlerts = False
+            objApp.DisplayAlerts = False
             '----------------------------------
             Dim FILEPATH As String = PstrExcelPath
             ' An empty path gives one empty element, so the dialog then opens with no file name.
@@ -232,7 +232,7 @@ Partial Public Class Frm0000MAIN
 
             ' Alerts are switched off again because this also runs after an error, before the
             ' earlier save step.
-            If Not lngApp Is Nothing Then lngApp.DisplayAlerts = False
+            If Not objApp Is Nothing Then objApp.DisplayAlerts = False
 
             MRComObject(DSBV)
             MRComObject(DSBA)
@@ -244,10 +244,10 @@ Partial Public Class Frm0000MAIN
             MRComObject(OBSheets)
             MRComObject(DSBK)
             MRComObject(OBWB)
-            If Not lngApp Is Nothing Then lngApp.Quit()
-            If Not lngApp Is Nothing Then lngApp.DisplayAlerts = V
+            If Not objApp Is Nothing Then objApp.Quit()
+            If Not objApp Is Nothing Then objApp.DisplayAlerts = V
 
-            MRComObject(lngApp)
+            MRComObject(objApp)
 
             S_ラベル_Disp("")
 

@@ -18,10 +18,10 @@ Partial Public Class Frm0000MAIN
         Dim EXCEL_MERGE = Nothing
         Dim EXCEL_VALUES = Nothing
         Dim EXCEL_VALUEC = Nothing
-        Dim Pobj出力データ(,) As Object
-        Dim Pint出力行 As Integer
+        Dim obj出力データ(,) As Object
+        Dim int出力行 As Integer
         Dim INT最終列 As Integer
-        Dim Pfrm0_9020BACK As Frm9020CANCEL
+        Dim Frm9020 As Frm9020CANCEL
         Dim BOOLDisplayAlerts As Boolean = True
 
         S_ラベル_Disp("ExcelImport中")
@@ -32,13 +32,13 @@ Partial Public Class Frm0000MAIN
             ' The returned cell's row minus 1 is the count of data rows, because row 1 holds
             ' headers and the data starts at row 2. For example, a returned row of 101 gives 100
             ' rows, read from rows 2 to 101.
-            Pint出力行 = EXCEL_CELLS.SpecialCells(11).Row - 1
+            int出力行 = EXCEL_CELLS.SpecialCells(11).Row - 1
             ' The file sheet is read as 38 columns wide. The folder import reads only 7.
             INT最終列 = 38
-            EXCEL_RANGE = EXCEL_SHEET.Range(EXCEL_CELLS(2, 1), EXCEL_CELLS(Pint出力行 + 1, INT最終列))
+            EXCEL_RANGE = EXCEL_SHEET.Range(EXCEL_CELLS(2, 1), EXCEL_CELLS(int出力行 + 1, INT最終列))
             ' Value of a multi-cell range comes back as a 1-based two-dimensional array. The
             ' dialog receives it together with the row count.
-            Pobj出力データ = EXCEL_RANGE.Value
+            obj出力データ = EXCEL_RANGE.Value
 
             DSE.Clear()
             DSG.Clear()
@@ -47,12 +47,12 @@ Partial Public Class Frm0000MAIN
             Dgvファイル編集.DataSource = New DS0000.DTFileDataTable
             Dgvファイル編集.SuspendLayout()
 
-            Pfrm0_9020BACK = New Frm9020CANCEL
-            With Pfrm0_9020BACK
-                .PobjData = Pobj出力データ
+            Frm9020 = New Frm9020CANCEL
+            With Frm9020
+                .PobjData = obj出力データ
                 .Pshr処理 = 4
-                .PlngRow = Pint出力行
-                .Pgb処理.Maximum = Pint出力行
+                .PlngRow = int出力行
+                .Pgb処理.Maximum = int出力行
                 .Pgb処理.Value = 0
                 .Pgb処理.Visible = True
                 .Lbl件数.Text = "0/" & .Pgb処理.Maximum.ToString
@@ -112,10 +112,10 @@ Partial Public Class Frm0000MAIN
         Dim EXCEL_MERGE = Nothing
         Dim EXCEL_VALUES = Nothing
         Dim EXCEL_VALUEC = Nothing
-        Dim Pobj出力データ(,) As Object
-        Dim Pint出力行 As Integer
+        Dim obj出力データ(,) As Object
+        Dim int出力行 As Integer
         Dim INT最終列 As Integer
-        Dim Pfrm0_9020BACK As Frm9020CANCEL
+        Dim Frm9020 As Frm9020CANCEL
         Dim BOOLDisplayAlerts As Boolean = True
 
         S_ラベル_Disp("ExcelImport中")
@@ -123,22 +123,22 @@ Partial Public Class Frm0000MAIN
         Try
             BOOLDisplayAlerts = EXCEL_APP.DisplayAlerts
             EXCEL_SHEET.Unprotect()
-            Pint出力行 = EXCEL_CELLS.SpecialCells(11).Row - 1
+            int出力行 = EXCEL_CELLS.SpecialCells(11).Row - 1
             INT最終列 = 7
-            EXCEL_RANGE = EXCEL_SHEET.Range(EXCEL_CELLS(2, 1), EXCEL_CELLS(Pint出力行 + 1, INT最終列))
-            Pobj出力データ = EXCEL_RANGE.Value
+            EXCEL_RANGE = EXCEL_SHEET.Range(EXCEL_CELLS(2, 1), EXCEL_CELLS(int出力行 + 1, INT最終列))
+            obj出力データ = EXCEL_RANGE.Value
 
             DSFE.Clear()
             DSF.Clear()
             Dgvフォルダ編集.DataSource = New DS0000.DTFolderDataTable
             Dgvフォルダ編集.SuspendLayout()
 
-            Pfrm0_9020BACK = New Frm9020CANCEL
-            With Pfrm0_9020BACK
-                .PobjData = Pobj出力データ
+            Frm9020 = New Frm9020CANCEL
+            With Frm9020
+                .PobjData = obj出力データ
                 .Pshr処理 = 9
-                .PlngRow = Pint出力行
-                .Pgb処理.Maximum = Pint出力行
+                .PlngRow = int出力行
+                .Pgb処理.Maximum = int出力行
                 .Pgb処理.Value = 0
                 .Pgb処理.Visible = True
                 .Lbl件数.Text = "0/" & .Pgb処理.Maximum.ToString

@@ -198,13 +198,13 @@ Partial Public Class Frm0000MAIN
 
         ' The last path segment is used as the default file name in the dialog.
         Dim arrpath() As String = PstrExcelPath.Split("\")
-        Dim fnamewoext As String = String.Empty
+        Dim fname As String = String.Empty
 
         If arrpath.Length > 0 Then
-            fnamewoext = arrpath(arrpath.Length - 1)
+            fname = arrpath(arrpath.Length - 1)
         End If
 
-        Ofdファイル.FileName = fnamewoext
+        Ofdファイル.FileName = fname
         Ofdファイル.InitialDirectory = IO.Path.GetDirectoryName(PstrExcelPath)
         Ofdファイル.Filter = "Microsoft Office Excel ファイル(*.xls)|*.xls"
 
@@ -299,8 +299,8 @@ Partial Public Class Frm0000MAIN
                 ' The folder is no longer on disk, so columns 2 to 6 of the row are greyed out
                 ' instead of being tracked as changes.
                 Dgvフォルダ編集.Rows(e.RowIndex).Cells(2).Style.BackColor = SystemColors.ControlDark
-                For PLngColCnt As Integer = 3 To 6
-                    Dgvフォルダ編集.Rows(e.RowIndex).Cells(PLngColCnt).Style.BackColor = SystemColors.ControlDark
+                For intCol As Integer = 3 To 6
+                    Dgvフォルダ編集.Rows(e.RowIndex).Cells(intCol).Style.BackColor = SystemColors.ControlDark
                 Next
 
             End If

@@ -84,8 +84,8 @@ Partial Public Class Frm0000MAIN
     ''' <summary>ListView に対象のフォルダを追加
     ''' </summary>
     ''' <param name="StrFullPath">フォルダパス</param>
-    ''' <param name="Boo">全てON/OFFに使用 表示は全てで登録は移動可能なもの</param>
-    Sub S_Lsv対象フォルダ_Add(StrFullPath As String, Boo As Boolean)
+    ''' <param name="Boo有効">チェック状態(_01_有効)</param>
+    Sub S_Lsv対象フォルダ_Add(StrFullPath As String, Boo有効 As Boolean)
         Dim DblSize As Double
         Dim LngFileCo As Long
         If System.IO.Directory.Exists(StrFullPath) Then
@@ -108,14 +108,14 @@ Partial Public Class Frm0000MAIN
                 StrSubItem(0) = ZCVALOPE.V_ToSize(DblSize, 2)
                 StrSubItem(1) = LngFileCo.ToString
                 Lsv対象フォルダ.Items.Add(DirInf.FullName).SubItems.AddRange(StrSubItem)
-                Lsv対象フォルダ.Items(Lsv対象フォルダ.Items.Count - 1).Checked = Boo
+                Lsv対象フォルダ.Items(Lsv対象フォルダ.Items.Count - 1).Checked = Boo有効
                 ' The row is added in step with the ListView item so both keep the same index,
                 ' which S_Lsv対象フォルダ_Delete relies on.
-                Mod0000.DSP.DTDir.AddDTDirRow(Boo, DirInf.FullName, DblSize, CInt(LngFileCo))
+                Mod0000.DSP.DTDir.AddDTDirRow(Boo有効, DirInf.FullName, DblSize, CInt(LngFileCo))
             End If
             ' For a folder that is already listed, size and count are still 0 here, so the totals
             ' do not grow twice for the same path.
-            If Boo Then Pdbl合計ファイル数F += LngFileCo : Pdbl合計ファイルサイズF += DblSize
+            If Boo有効 Then Pdbl合計ファイル数F += LngFileCo : Pdbl合計ファイルサイズF += DblSize
         End If
 
     End Sub
