@@ -220,37 +220,37 @@ Public Class Frm0010SEARCH
                 Txt名称.Text = DRarySearch(0)._01_名称
                 '内容1
                 Dim strField As String = DRarySearch(0)._03_内容1
-                Dim strFiles() As String
+                Dim strWords() As String
 
-                strFiles = strField.Split(",")
+                strWords = strField.Split(",")
 
-                For Each file In strFiles
-                    If Not file.Equals(String.Empty) Then
-                        ListBox1.Items.Add(file)
+                For Each word In strWords
+                    If Not word.Equals(String.Empty) Then
+                        ListBox1.Items.Add(word)
                     End If
                 Next
 
                 '内容2
                 strField = DRarySearch(0)._06_内容2
-                Dim strFiles2() As String
+                Dim strWords2() As String
 
-                strFiles2 = strField.Split(",")
+                strWords2 = strField.Split(",")
 
-                For Each file In strFiles2
-                    If Not file.Equals(String.Empty) Then
-                        ListBox2.Items.Add(file)
+                For Each word In strWords2
+                    If Not word.Equals(String.Empty) Then
+                        ListBox2.Items.Add(word)
                     End If
                 Next
 
                 '内容3
                 strField = DRarySearch(0)._09_内容3
-                Dim strFiles3() As String
+                Dim strWords3() As String
 
-                strFiles3 = strField.Split(",")
+                strWords3 = strField.Split(",")
 
-                For Each file In strFiles3
-                    If Not file.Equals(String.Empty) Then
-                        ListBox3.Items.Add(file)
+                For Each word In strWords3
+                    If Not word.Equals(String.Empty) Then
+                        ListBox3.Items.Add(word)
                     End If
                 Next
 
