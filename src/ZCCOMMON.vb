@@ -181,17 +181,17 @@ L0:
     Public Sub C_LOG_Create(ByVal Shr区分 As Short, ByVal Str内容 As String)
         Dim objFStream As System.IO.FileStream
         Dim objWriter As System.IO.StreamWriter
-        Dim Str As String = PTstrAPPF & PTstrLog & ".log"
+        Dim Strファイル As String = PTstrAPPF & PTstrLog & ".log"
         '
         Try
             ' The file is created first so the appending writer always finds it. Text is written
             ' in the system default encoding.
-            If System.IO.File.Exists(Str) = False Then
-                objFStream = System.IO.File.Create(Str)
+            If System.IO.File.Exists(Strファイル) = False Then
+                objFStream = System.IO.File.Create(Strファイル)
                 objFStream.Close()
             End If
             ''
-            objWriter = New System.IO.StreamWriter(Str, True, System.Text.Encoding.Default)
+            objWriter = New System.IO.StreamWriter(Strファイル, True, System.Text.Encoding.Default)
             ' 0 writes an error header and 1 a log header. Any other value writes the content with
             ' no header. Every SQL statement passes through here before it runs.
             Select Case Shr区分
@@ -217,37 +217,37 @@ L0:
 
         Dim xw As System.Xml.XmlWriter = Nothing
         Try
-            Dim PicInt件数 As Integer
-            Dim Shr0 As Short
-            Dim Str仮 As String
+            Dim Int最終添字 As Integer
+            Dim Shr一致 As Short
+            Dim Strファイル As String
             Dim Lcv As Integer
             ''
-            Shr0 = 0
+            Shr一致 = 0
             If IsNothing(StrSettings) Then
-                PicInt件数 = -1
+                Int最終添字 = -1
             Else
-                PicInt件数 = UBound(StrSettings)
+                Int最終添字 = UBound(StrSettings)
             End If
             ' Only the first entry with a matching key is updated. A new key is appended, so 3
             ' entries (UBound 2) grow to 4. With no settings yet the count is -1 and the array
             ' becomes one slot.
-            For Lcv = 0 To PicInt件数
+            For Lcv = 0 To Int最終添字
                 If StrSettings(Lcv).StrKey = Strキー Then
                     StrSettings(Lcv).StrVal = Str値
-                    Shr0 = 1
+                    Shr一致 = 1
                     Exit For
                 End If
             Next
-            If Shr0 = 0 Then
+            If Shr一致 = 0 Then
                 ''部分一致データ無しの場合
-                ReDim Preserve StrSettings(PicInt件数 + 1)
+                ReDim Preserve StrSettings(Int最終添字 + 1)
                 StrSettings(UBound(StrSettings)).StrKey = Strキー
                 StrSettings(UBound(StrSettings)).StrVal = Str値
             End If
             ''
             If Boo書込 = True Then
                 ''XMLファイルヘの書込
-                Str仮 = PTstrAPPF & PTstrXml & ".xml"
+                Strファイル = PTstrAPPF & PTstrXml & ".xml"
                 ''
                 Dim WriterSetting As New System.Xml.XmlWriterSettings
                 With WriterSetting
@@ -256,7 +256,7 @@ L0:
                     .IndentChars = vbTab                    'インデントしない場合、Indent=False
                 End With
                 ''
-                xw = System.Xml.XmlWriter.Create(Str仮, WriterSetting)
+                xw = System.Xml.XmlWriter.Create(Strファイル, WriterSetting)
                 ''
                 xw.WriteStartDocument()
                 xw.WriteStartElement(PTstrAPPN)         'XML 親ノード名
@@ -280,37 +280,37 @@ L0:
         Dim XrDoc As System.Xml.XmlReader = Nothing
         Try
             Dim XrSetReader As System.Xml.XmlReaderSettings = New System.Xml.XmlReaderSettings
-            Dim Str仮 As String
-            Dim PicInt件数 As Integer
+            Dim Strファイル As String
+            Dim Int最終添字 As Integer
             'XMLファイルの読込
-            Str仮 = PTstrAPPF & PTstrXml & ".xml"
+            Strファイル = PTstrAPPF & PTstrXml & ".xml"
             ' When the file is missing, StrSettings is left as it was and the caller runs on
             ' defaults.
-            If System.IO.File.Exists(Str仮) = False Then
+            If System.IO.File.Exists(Strファイル) = False Then
                 M_Msg("Iその他", "設定ファイルが見つかりません。" & vbCrLf &
                       "設定ファイルを作成し、初期設定で起動します。", "")
                 Exit Sub
             End If
-            XrDoc = System.Xml.XmlReader.Create(Str仮)
+            XrDoc = System.Xml.XmlReader.Create(Strファイル)
             ''
             If IsNothing(StrSettings) Then
-                PicInt件数 = -1
+                Int最終添字 = -1
             Else
-                PicInt件数 = UBound(StrSettings)
+                Int最終添字 = UBound(StrSettings)
             End If
             ''
             Do While XrDoc.Read
                 Select Case XrDoc.NodeType()
                     Case Xml.XmlNodeType.Element     'startタグ
-                        ' Each start tag, including the root, grows the array by one. PicInt件数
+                        ' Each start tag, including the root, grows the array by one. Int最終添字
                         ' only advances when text is read, so an element without text is
                         ' overwritten by the next one. For example, the root takes slot 0, the
                         ' first child reuses slot 0, and its text fixes it at count 0.
-                        ReDim Preserve StrSettings(PicInt件数 + 1)
+                        ReDim Preserve StrSettings(Int最終添字 + 1)
                         StrSettings(UBound(StrSettings)).StrKey = XrDoc.LocalName
                     Case Xml.XmlNodeType.Text        'エレメント内のテキスト
                         StrSettings(UBound(StrSettings)).StrVal = XrDoc.Value
-                        PicInt件数 = UBound(StrSettings)
+                        Int最終添字 = UBound(StrSettings)
                 End Select
             Loop
             XrDoc.Close()
@@ -342,14 +342,14 @@ L0:
         Try
             ''
             'XMLファイルの読込
-            Dim Str0 As String, Shr1 As Short
+            Dim Strファイル As String, Shr対象 As Short
             Dim XrDoc As System.Xml.XmlReader
             Dim XrSetReader As System.Xml.XmlReaderSettings
-            Str0 = PTstrAPPF & PTstrXml_F & ".xml"
+            Strファイル = PTstrAPPF & PTstrXml_F & ".xml"
             XrSetReader = New System.Xml.XmlReaderSettings()
-            If System.IO.File.Exists(Str0) = False Then Exit Sub
-            XrDoc = System.Xml.XmlReader.Create(Str0)
-            Shr1 = 0
+            If System.IO.File.Exists(Strファイル) = False Then Exit Sub
+            XrDoc = System.Xml.XmlReader.Create(Strファイル)
+            Shr対象 = 0
             ''
             DSP.DTSubDir.Clear()
             While XrDoc.Read()
@@ -357,12 +357,12 @@ L0:
                     Case Xml.XmlNodeType.Element     'startタグ
                         Select Case XrDoc.LocalName
                             Case "F"
-                                Shr1 = 1
+                                Shr対象 = 1
                             Case Else
-                                Shr1 = 0
+                                Shr対象 = 0
                         End Select
                     Case Xml.XmlNodeType.Text        'エレメント内のテキスト
-                        Select Case Shr1
+                        Select Case Shr対象
                             Case 1
                                 ' Only text inside "F" elements is used. The text is split on "?"
                                 ' into the enabled flag for CBool and the full path. "?" cannot
@@ -381,15 +381,15 @@ L0:
     Public Sub C_XML_Write_対象フォルダ()
         Dim xw As System.Xml.XmlWriter = Nothing
         Try
-            Dim Str0 As String
-            Str0 = PTstrAPPF & PTstrXml_F & ".xml"
+            Dim Strファイル As String
+            Strファイル = PTstrAPPF & PTstrXml_F & ".xml"
             Dim WriterSetting As New System.Xml.XmlWriterSettings
             With WriterSetting
                 .Encoding = System.Text.Encoding.UTF8   'エンコーディング
                 .Indent = True                          'インデント
                 .IndentChars = vbTab                    'インデントしない場合、Indent=False
             End With
-            xw = System.Xml.XmlWriter.Create(Str0, WriterSetting)
+            xw = System.Xml.XmlWriter.Create(Strファイル, WriterSetting)
             ''
             xw.WriteStartDocument()
             xw.WriteStartElement(PTstrAPPN)         'XML 親ノード名
@@ -412,14 +412,14 @@ L0:
         Try
             ''
             'XMLファイルの読込
-            Dim Str0 As String, Shr1 As Short
+            Dim Strファイル As String, Shr対象 As Short
             Dim XrDoc As System.Xml.XmlReader
             Dim XrSetReader As System.Xml.XmlReaderSettings
-            Str0 = PTstrAPPF & PTstrXml_S & ".xml"
+            Strファイル = PTstrAPPF & PTstrXml_S & ".xml"
             XrSetReader = New System.Xml.XmlReaderSettings()
-            If System.IO.File.Exists(Str0) = False Then Exit Sub
-            XrDoc = System.Xml.XmlReader.Create(Str0)
-            Shr1 = 0
+            If System.IO.File.Exists(Strファイル) = False Then Exit Sub
+            XrDoc = System.Xml.XmlReader.Create(Strファイル)
+            Shr対象 = 0
             ''
             DSP.DTSearch.Clear()
             While XrDoc.Read()
@@ -427,12 +427,12 @@ L0:
                     Case Xml.XmlNodeType.Element     'startタグ
                         Select Case XrDoc.LocalName
                             Case "S"
-                                Shr1 = 1
+                                Shr対象 = 1
                             Case Else
-                                Shr1 = 0
+                                Shr対象 = 0
                         End Select
                     Case Xml.XmlNodeType.Text        'エレメント内のテキスト
-                        Select Case Shr1
+                        Select Case Shr対象
                             Case 1
                                 ' Twelve "?"-separated fields in the order C_XML_Write_仮想フォルダ
                                 ' writes them. A name starting with "分類フォルダ" is loaded with that
@@ -455,15 +455,15 @@ L0:
     Public Sub C_XML_Write_仮想フォルダ()
         Dim xw As System.Xml.XmlWriter = Nothing
         Try
-            Dim Str0 As String
-            Str0 = PTstrAPPF & PTstrXml_S & ".xml"
+            Dim Strファイル As String
+            Strファイル = PTstrAPPF & PTstrXml_S & ".xml"
             Dim WriterSetting As New System.Xml.XmlWriterSettings
             With WriterSetting
                 .Encoding = System.Text.Encoding.UTF8   'エンコーディング
                 .Indent = True                          'インデント
                 .IndentChars = vbTab                    'インデントしない場合、Indent=False
             End With
-            xw = System.Xml.XmlWriter.Create(Str0, WriterSetting)
+            xw = System.Xml.XmlWriter.Create(Strファイル, WriterSetting)
             ''
             xw.WriteStartDocument()
             xw.WriteStartElement(PTstrAPPN)         'XML 親ノード名
