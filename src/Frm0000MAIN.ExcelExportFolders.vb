@@ -197,9 +197,8 @@ Partial Public Class Frm0000MAIN
             ' prompt.
             objApp.DisplayAlerts = False
             '----------------------------------
-            Dim FILEPATH As String = PstrExcelPath
             ' An empty path gives one empty element, so the dialog then opens with no file name.
-            Dim FILENAMEDIV() As String = FILEPATH.Split("\"c)
+            Dim FILENAMEDIV() As String = PstrExcelPath.Split("\"c)
 
             Dim FILENAME As String
             FILENAME = String.Empty

@@ -13,11 +13,6 @@ Partial Public Class Frm0000MAIN
         Dim EXCEL_CELLS = EXCEL_SHEET.Cells
         Dim EXCEL_COLUMNS = EXCEL_SHEET.Columns
         Dim EXCEL_RANGE = Nothing
-        Dim EXCEL_RANGEC = Nothing
-        Dim EXCEL_SELECT As Object = Nothing
-        Dim EXCEL_MERGE = Nothing
-        Dim EXCEL_VALUES = Nothing
-        Dim EXCEL_VALUEC = Nothing
         Dim obj出力データ(,) As Object
         Dim int出力行 As Integer
         Dim INT最終列 As Integer
@@ -73,9 +68,6 @@ Partial Public Class Frm0000MAIN
 
             ' Child objects are released before their parents, and the application object is
             ' released last.
-            MRComObject(EXCEL_VALUEC)
-            MRComObject(EXCEL_VALUES)
-            MRComObject(EXCEL_RANGEC)
             MRComObject(EXCEL_RANGE)
             MRComObject(EXCEL_COLUMNS)
             MRComObject(EXCEL_CELLS)
@@ -107,11 +99,6 @@ Partial Public Class Frm0000MAIN
         Dim EXCEL_CELLS = EXCEL_SHEET.Cells
         Dim EXCEL_COLUMNS = EXCEL_SHEET.Columns
         Dim EXCEL_RANGE = Nothing
-        Dim EXCEL_RANGEC = Nothing
-        Dim EXCEL_SELECT As Object = Nothing
-        Dim EXCEL_MERGE = Nothing
-        Dim EXCEL_VALUES = Nothing
-        Dim EXCEL_VALUEC = Nothing
         Dim obj出力データ(,) As Object
         Dim int出力行 As Integer
         Dim INT最終列 As Integer
@@ -153,9 +140,6 @@ Partial Public Class Frm0000MAIN
 
             If Not EXCEL_APP Is Nothing Then EXCEL_APP.DisplayAlerts = False
 
-            MRComObject(EXCEL_VALUEC)
-            MRComObject(EXCEL_VALUES)
-            MRComObject(EXCEL_RANGEC)
             MRComObject(EXCEL_RANGE)
             MRComObject(EXCEL_COLUMNS)
             MRComObject(EXCEL_CELLS)

@@ -227,7 +227,7 @@ Partial Public Class Frm0000MAIN
         Dim drarr() As DS0000.DTFolderRow
         Dim dr As DS0000.DTFolderRow
 
-        drarr = CType(dt.Select("_00_親フォルダ='" & Mod0000.F_SQL_STR(dgv.Rows(e.RowIndex).Cells(0).Value) & "' and _01_現在の名前='" & Mod0000.F_SQL_STR(dgv.Rows(e.RowIndex).Cells(1).Value) & "'"), DS0000.DTFolderRow())
+        drarr = dt.Select("_00_親フォルダ='" & Mod0000.F_SQL_STR(dgv.Rows(e.RowIndex).Cells(0).Value) & "' and _01_現在の名前='" & Mod0000.F_SQL_STR(dgv.Rows(e.RowIndex).Cells(1).Value) & "'")
 
         dr = Nothing
 

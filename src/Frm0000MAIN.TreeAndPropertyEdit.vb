@@ -15,7 +15,7 @@ Partial Public Class Frm0000MAIN
         Dim DV As DataView = DSS.DTFile.DefaultView
         Dim DTSR() As DS0000.DTSearchRow
         Dim Wstr条件 As String = ""
-        DTSR = CType(DSP.DTSearch.Select("_00_フルパス='" & F_SQL_STR(Trv仮想フォルダ.SelectedNode.FullPath) & "'"), DS0000.DTSearchRow())
+        DTSR = DSP.DTSearch.Select("_00_フルパス='" & F_SQL_STR(Trv仮想フォルダ.SelectedNode.FullPath) & "'")
         Try
 
             S_ラベル_Disp("ファイル検索中")
@@ -25,7 +25,7 @@ Partial Public Class Frm0000MAIN
             If DTSR.Length = 0 Then Exit Sub
             If DTSR(0)._02_条件1.Equals(String.Empty) = False And DTSR(0)._03_内容1.Equals(String.Empty) = False Then
                 Wstr条件 &= "("
-                For Each str As String In DTSR(0)._03_内容1.Split(CChar(","))
+                For Each str As String In DTSR(0)._03_内容1.Split(","c)
                     ' No joining operator goes directly after the opening bracket, so the first
                     ' value in a group has none.
                     If Wstr条件.Substring(Wstr条件.Length - 1).Equals("(") = False Then
@@ -44,7 +44,7 @@ Partial Public Class Frm0000MAIN
                     Wstr条件 &= " " & DTSR(0)._11_ANDOR
                 End If
                 Wstr条件 &= "("
-                For Each str As String In DTSR(0)._06_内容2.Split(CChar(","))
+                For Each str As String In DTSR(0)._06_内容2.Split(","c)
                     If Wstr条件.Substring(Wstr条件.Length - 1).Equals("(") = False Then
                         Wstr条件 &= " " & DTSR(0)._07_ANDOR2
                     End If
@@ -64,7 +64,7 @@ Partial Public Class Frm0000MAIN
                     Wstr条件 &= " " & DTSR(0)._11_ANDOR
                 End If
                 Wstr条件 &= "("
-                For Each str As String In DTSR(0)._09_内容3.Split(CChar(","))
+                For Each str As String In DTSR(0)._09_内容3.Split(","c)
                     If Wstr条件.Substring(Wstr条件.Length - 1).Equals("(") = False Then
                         Wstr条件 &= " " & DTSR(0)._10_ANDOR3
                     End If
@@ -190,7 +190,7 @@ Partial Public Class Frm0000MAIN
                         Dim DTSR() As DS0000.DTSearchRow
                         ' Search rows are keyed by the tree path. The node's own row is recreated
                         ' under the clone's path, and a move deletes the old row, while a copy keeps it.
-                        DTSR = CType(DSP.DTSearch.Select("_00_フルパス='" & F_SQL_STR(SourceNode.FullPath) & "'"), DS0000.DTSearchRow())
+                        DTSR = DSP.DTSearch.Select("_00_フルパス='" & F_SQL_STR(SourceNode.FullPath) & "'")
 
                         For Each DR As DS0000.DTSearchRow In DTSR
                             If DR._00_フルパス.ToString.Equals(SourceNode.FullPath) Then
@@ -204,7 +204,7 @@ Partial Public Class Frm0000MAIN
                         ' The trailing backslash limits the match to descendants, so "A\B" does
                         ' not catch "A\BC". Each descendant gets a row under the clone's path, with
                         ' the rest of its path kept, and only a move deletes the old one.
-                        DTSR = CType(DSP.DTSearch.Select("_00_フルパス LIKE '" & F_SQL_STR(SourceNode.FullPath) & "\%'"), DS0000.DTSearchRow())
+                        DTSR = DSP.DTSearch.Select("_00_フルパス LIKE '" & F_SQL_STR(SourceNode.FullPath) & "\%'")
                         For Each DR As DS0000.DTSearchRow In DTSR
                             If DR._00_フルパス.Substring(0, SourceNode.FullPath.Length).Equals(SourceNode.FullPath) Then
                                 DSP.DTSearch.AddDTSearchRow(CloneNode.FullPath & DR._00_フルパス.Substring(SourceNode.FullPath.Length), DR._01_名称, DR._02_条件1, DR._03_内容1, DR._04_ANDOR1, DR._05_条件2, DR._06_内容2, DR._07_ANDOR2, DR._08_条件3, DR._09_内容3, DR._10_ANDOR3, DR._11_ANDOR)
@@ -440,7 +440,7 @@ Partial Public Class Frm0000MAIN
         End Try
 
         ' The last path segment of the previous workbook path is offered as the default file name.
-        WstrPath = PstrExcelPath.Split(CChar("\"))
+        WstrPath = PstrExcelPath.Split("\"c)
         WstrFILE = String.Empty
         If WstrPath.Length > 0 Then
             WstrFILE = WstrPath(WstrPath.Length - 1)
@@ -473,7 +473,7 @@ Partial Public Class Frm0000MAIN
         Dim DTFleRS() As DS0000.DTFileRow
         ' The original row is found by folder and current name, which are columns 0 and 1. The
         ' loop then requires an exact match on both values.
-        DTFleRS = CType(DSE.DTFile.Select("_00_フォルダ='" & F_SQL_STR(Dgv.Rows(e.RowIndex).Cells(0).Value) & "' and _01_現在の名前='" & F_SQL_STR(Dgv.Rows(e.RowIndex).Cells(1).Value) & "'"), DS0000.DTFileRow())
+        DTFleRS = DSE.DTFile.Select("_00_フォルダ='" & F_SQL_STR(Dgv.Rows(e.RowIndex).Cells(0).Value) & "' and _01_現在の名前='" & F_SQL_STR(Dgv.Rows(e.RowIndex).Cells(1).Value) & "'")
         DTFleR = Nothing
         If DTFleRS.Length > 0 Then
             For Each DTFleR2 As DS0000.DTFileRow In DTFleRS

@@ -404,7 +404,7 @@ Public Class Frm0010SEARCH
                     ' New mode rejects any exact match. Edit mode lets one match pass only when the
                     ' name is unchanged, because the row being edited then has this very path. A
                     ' match under a new name is another folder, and a second match is a duplicate.
-                    If (Pshrモード = CShort(0) And I_RETURN_COUNT = 0) Or (Pshrモード = CShort(1) And (I_RETURN_COUNT = 1 Or Not strFullPath.Equals(PstrFullPath))) Then
+                    If (Pshrモード = 0 And I_RETURN_COUNT = 0) Or (Pshrモード = 1 And (I_RETURN_COUNT = 1 Or Not strFullPath.Equals(PstrFullPath))) Then
                         Txt名称.Focus()
                         ZCMESSAGE.M_Msg("Eその他", "指定された名前は既に存在します。別の名前を指定してください。", "")
                         Exit Sub
@@ -416,7 +416,7 @@ Public Class Frm0010SEARCH
 
             ' Only the first row with exactly the old path is updated. If none exists nothing is
             ' written, yet the dialog still closes with OK.
-            If Pshrモード = CShort(1) Then
+            If Pshrモード = 1 Then
                 DRarSearch = DSP.DTSearch.Select("_00_フルパス='" & F_SQL_STR(PstrFullPath) & "'")
                 For Each DTSearchRow In DRarSearch
                     If DTSearchRow._00_フルパス.ToString.Equals(PstrFullPath) Then
@@ -449,7 +449,7 @@ Public Class Frm0010SEARCH
 
             End If
 
-            If Pshrモード = CShort(1) AndAlso Not PstrFullPath.Equals(strFullPath) Then
+            If Pshrモード = 1 AndAlso Not PstrFullPath.Equals(strFullPath) Then
                 DRarSearch = Nothing
                 ' Descendants get the old prefix swapped for the new one. For example, "\A\B\D"
                 ' with old "\A\B" and new "\A\C" becomes "\A\C\D". The trailing backslash in the

@@ -22,7 +22,6 @@ Module ZCCOMMON
         ''
         Return 0
 L0:
-        Dim intErrNo As Integer = Err.Number
         M_Msg("Cその他", Err.Erl & vbCrLf & Err.Number & vbCrLf & Err.Description, System.Reflection.MethodBase.GetCurrentMethod().Name)
         Return -1
     End Function
@@ -279,7 +278,6 @@ L0:
     Public Sub C_XML_Read()
         Dim XrDoc As System.Xml.XmlReader = Nothing
         Try
-            Dim XrSetReader As System.Xml.XmlReaderSettings = New System.Xml.XmlReaderSettings
             Dim Strファイル As String
             Dim Int最終添字 As Integer
             'XMLファイルの読込
@@ -344,9 +342,7 @@ L0:
             'XMLファイルの読込
             Dim Strファイル As String, Shr対象 As Short
             Dim XrDoc As System.Xml.XmlReader
-            Dim XrSetReader As System.Xml.XmlReaderSettings
             Strファイル = PTstrAPPF & PTstrXml_F & ".xml"
-            XrSetReader = New System.Xml.XmlReaderSettings()
             If System.IO.File.Exists(Strファイル) = False Then Exit Sub
             XrDoc = System.Xml.XmlReader.Create(Strファイル)
             Shr対象 = 0
@@ -414,9 +410,7 @@ L0:
             'XMLファイルの読込
             Dim Strファイル As String, Shr対象 As Short
             Dim XrDoc As System.Xml.XmlReader
-            Dim XrSetReader As System.Xml.XmlReaderSettings
             Strファイル = PTstrAPPF & PTstrXml_S & ".xml"
-            XrSetReader = New System.Xml.XmlReaderSettings()
             If System.IO.File.Exists(Strファイル) = False Then Exit Sub
             XrDoc = System.Xml.XmlReader.Create(Strファイル)
             Shr対象 = 0
