@@ -217,8 +217,8 @@ Partial Public Class Frm0000MAIN
         '列ソート
         If V_ToStr(C_Set_Get("ソート列仮想"), False).Equals(String.Empty) = False Then
             ' The saved order is the integer value of SortOrder (None 0, Ascending 1, Descending
-            ' 2). Any value other than 1 sorts descending.
-            If V_ToInt(C_Set_Get("ソート順仮想")).Equals(1) = True Then
+            ' 2). Any value other than Ascending sorts descending.
+            If V_ToInt(C_Set_Get("ソート順仮想")) = SortOrder.Ascending Then
                 Dgvファイル検索.Sort(Dgvファイル検索.Columns(V_ToInt(C_Set_Get("ソート列仮想"))), System.ComponentModel.ListSortDirection.Ascending)
             Else
                 Dgvファイル検索.Sort(Dgvファイル検索.Columns(V_ToInt(C_Set_Get("ソート列仮想"))), System.ComponentModel.ListSortDirection.Descending)
@@ -226,7 +226,7 @@ Partial Public Class Frm0000MAIN
         End If
 
         If V_ToStr(C_Set_Get("ソート列編集"), False).Equals(String.Empty) = False Then
-            If V_ToInt(C_Set_Get("ソート順編集")).Equals(1) = True Then
+            If V_ToInt(C_Set_Get("ソート順編集")) = SortOrder.Ascending Then
                 Dgvファイル編集.Sort(Dgvファイル編集.Columns(V_ToInt(C_Set_Get("ソート列編集"))), System.ComponentModel.ListSortDirection.Ascending)
             Else
                 Dgvファイル編集.Sort(Dgvファイル編集.Columns(V_ToInt(C_Set_Get("ソート列編集"))), System.ComponentModel.ListSortDirection.Descending)
@@ -251,7 +251,7 @@ Partial Public Class Frm0000MAIN
 
         '列ソート
         If V_ToStr(C_Set_Get("ソート列フォルダ編集"), False).Equals(String.Empty) = False Then
-            If V_ToInt(C_Set_Get("ソート順フォルダ編集")).Equals(1) = True Then
+            If V_ToInt(C_Set_Get("ソート順フォルダ編集")) = SortOrder.Ascending Then
                 Dgvフォルダ編集.Sort(Dgvフォルダ編集.Columns(V_ToInt(C_Set_Get("ソート列フォルダ編集"))), System.ComponentModel.ListSortDirection.Ascending)
             Else
                 Dgvフォルダ編集.Sort(Dgvフォルダ編集.Columns(V_ToInt(C_Set_Get("ソート列フォルダ編集"))), System.ComponentModel.ListSortDirection.Descending)
